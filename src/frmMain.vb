@@ -159,7 +159,7 @@ Public Class frmMain
 
         Else
             'read fields:
-            Single.TryParse(txtCustomFovAr_WantedFov.Text, sngFov)
+            Single.TryParse(txtCustomFovAr_WantedFov.Text, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, sngFov)
 
             ' An unparsable FOV becomes 0, so the accepted range is strictly between 0 and 360.
             If (sngFov <= 0 Or sngFov >= 360) Then 'if values are invalid:

@@ -136,6 +136,17 @@ Public Class FormJobTests
             Assert.Equal(90.5F, BitConverter.ToSingle(bytAfter, lngOffset))
         Next
         Assert.Equal("90.5", frm.lblCustomFovAr_CurrentFov.Text)
+
+        ' The typed dot is the decimal point even where the culture groups thousands with it.
+        Dim ciBefore = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            frm.txtCustomFovAr_WantedFov.Text = "60.5"
+            Answer(AddressOf frm.btnCustomFovAr_Apply_Fov.PerformClick)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = ciBefore
+        End Try
+        Assert.Equal(60.5F, BitConverter.ToSingle(File.ReadAllBytes(strExeFile), GlobalVars.Offset_SteamAndGogExe_FOV1))
     End Sub
 
     <Fact>
