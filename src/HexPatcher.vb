@@ -70,14 +70,15 @@ Public Class HexPatcher
         If (strFilepath.Length > 0 AndAlso File.Exists(strFilepath)) Then
             Try
 
-                Dim objFileStream As New FileStream(strFilepath, FileMode.Open)
-                Dim objBinaryReader As New BinaryReader(objFileStream)
-                objBinaryReader.BaseStream.Seek(objOffset, SeekOrigin.Begin)
-                Dim sngValue As Single = objBinaryReader.ReadSingle()
-                objBinaryReader.Close()
-                objFileStream.Close()
+                Using objFileStream As New FileStream(strFilepath, FileMode.Open)
+                    Dim objBinaryReader As New BinaryReader(objFileStream)
+                    objBinaryReader.BaseStream.Seek(objOffset, SeekOrigin.Begin)
+                    Dim sngValue As Single = objBinaryReader.ReadSingle()
+                    objBinaryReader.Close()
+                    objFileStream.Close()
 
-                Return sngValue
+                    Return sngValue
+                End Using
 
             Catch ex As Exception
                 MsgBox(String.Format(GlobalVars.Error_ThrownException, ex.Message), MsgBoxStyle.Critical)
@@ -94,14 +95,15 @@ Public Class HexPatcher
         If (strFilepath.Length > 0 AndAlso File.Exists(strFilepath)) Then
             Try
 
-                Dim objFileStream As New FileStream(strFilepath, FileMode.Open)
-                Dim objBinaryReader As New BinaryReader(objFileStream)
-                objBinaryReader.BaseStream.Seek(objOffset, SeekOrigin.Begin)
-                Dim sngValue As Int16 = objBinaryReader.ReadInt16()
-                objBinaryReader.Close()
-                objFileStream.Close()
+                Using objFileStream As New FileStream(strFilepath, FileMode.Open)
+                    Dim objBinaryReader As New BinaryReader(objFileStream)
+                    objBinaryReader.BaseStream.Seek(objOffset, SeekOrigin.Begin)
+                    Dim sngValue As Int16 = objBinaryReader.ReadInt16()
+                    objBinaryReader.Close()
+                    objFileStream.Close()
 
-                Return sngValue
+                    Return sngValue
+                End Using
 
             Catch ex As Exception
                 MsgBox(String.Format(GlobalVars.Error_ThrownException, ex.Message), MsgBoxStyle.Critical)
