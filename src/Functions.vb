@@ -20,20 +20,20 @@ Public Class Functions
         Dim sngOutput As Single
 
         Try
-            Dim k As Int32
-            Dim q(3) As Byte
-            Dim j As Int32
-            k = 0
+            Dim intByteIndex As Int32
+            Dim bytBuff(3) As Byte
+            Dim intCharIndex As Int32
+            intByteIndex = 0
 
             ' The eight hex characters are read most significant byte first and stored in reverse,
             ' giving the little-endian order BitConverter expects on a little-endian machine;
             ' "3F800000" becomes bytes 00 00 80 3F, which is 1.0.
-            For j = 6 To 0 Step -2
-                q(k) = Byte.Parse(strHexValue.Substring(j, 2), Globalization.NumberStyles.HexNumber)
-                k += 1
-            Next j
+            For intCharIndex = 6 To 0 Step -2
+                bytBuff(intByteIndex) = Byte.Parse(strHexValue.Substring(intCharIndex, 2), Globalization.NumberStyles.HexNumber)
+                intByteIndex += 1
+            Next intCharIndex
 
-            sngOutput = BitConverter.ToSingle(q, 0)
+            sngOutput = BitConverter.ToSingle(bytBuff, 0)
 
         Catch ex As Exception
             ' Empty, null or shorter input ends up here; characters after the eighth are ignored.
