@@ -7,7 +7,7 @@ Public Class HexPatcher
     ''' or a missing file does nothing, and errors are only shown in a message box, never passed to
     ''' the caller.
     ''' </summary>
-    Public Shared Sub Write_Single(strFilepath As String, objOffset As Long, sngValue As Single)
+    Public Shared Sub Write_Single(strFilepath As String, lngOffset As Long, sngValue As Single)
 
         If (strFilepath.Length > 0 AndAlso File.Exists(strFilepath)) Then
             Try
@@ -15,9 +15,9 @@ Public Class HexPatcher
                 Dim objFileStream As New FileStream(strFilepath, FileMode.Open)
                 ' Only the start offset is checked, so a value starting at or within 4 bytes of
                 ' the end makes the file longer.
-                If (objFileStream.Length >= objOffset) Then
+                If (objFileStream.Length >= lngOffset) Then
                     Dim objBinaryWriter As New BinaryWriter(objFileStream)
-                    objBinaryWriter.BaseStream.Seek(objOffset, SeekOrigin.Begin)
+                    objBinaryWriter.BaseStream.Seek(lngOffset, SeekOrigin.Begin)
                     ' BinaryWriter stores the Single as 4 bytes in little-endian IEEE 754 order.
                     objBinaryWriter.Write(sngValue)
                     ' Closing the writer also closes the stream, so the Close further down has
@@ -38,15 +38,15 @@ Public Class HexPatcher
     ''' <summary>
     ''' Same rules as Write_Single, but writes 2 little-endian bytes.
     ''' </summary>
-    Public Shared Sub Write_Short(strFilepath As String, objOffset As Long, intValue As Int16)
+    Public Shared Sub Write_Short(strFilepath As String, lngOffset As Long, intValue As Int16)
 
         If (strFilepath.Length > 0 AndAlso File.Exists(strFilepath)) Then
             Try
 
                 Dim objFileStream As New FileStream(strFilepath, FileMode.Open)
-                If (objFileStream.Length >= objOffset) Then
+                If (objFileStream.Length >= lngOffset) Then
                     Dim objBinaryWriter As New BinaryWriter(objFileStream)
-                    objBinaryWriter.BaseStream.Seek(objOffset, SeekOrigin.Begin)
+                    objBinaryWriter.BaseStream.Seek(lngOffset, SeekOrigin.Begin)
                     objBinaryWriter.Write(intValue)
                     objBinaryWriter.Close()
                 Else
@@ -65,14 +65,14 @@ Public Class HexPatcher
     ''' Returns 0 for an empty path, a missing file or any read error, such as reading past the end.
     ''' Callers cannot tell that apart from a stored 0.
     ''' </summary>
-    Public Shared Function Read_Single(strFilepath As String, objOffset As Long) As Single
+    Public Shared Function Read_Single(strFilepath As String, lngOffset As Long) As Single
 
         If (strFilepath.Length > 0 AndAlso File.Exists(strFilepath)) Then
             Try
 
                 Using objFileStream As New FileStream(strFilepath, FileMode.Open)
                     Dim objBinaryReader As New BinaryReader(objFileStream)
-                    objBinaryReader.BaseStream.Seek(objOffset, SeekOrigin.Begin)
+                    objBinaryReader.BaseStream.Seek(lngOffset, SeekOrigin.Begin)
                     Dim sngValue As Single = objBinaryReader.ReadSingle()
                     objBinaryReader.Close()
                     objFileStream.Close()
@@ -90,19 +90,19 @@ Public Class HexPatcher
     ''' <summary>
     ''' Same rules as Read_Single: 0 on any failure, read as 2 little-endian bytes.
     ''' </summary>
-    Public Shared Function Read_Short(strFilepath As String, objOffset As Long) As Int16
+    Public Shared Function Read_Short(strFilepath As String, lngOffset As Long) As Int16
 
         If (strFilepath.Length > 0 AndAlso File.Exists(strFilepath)) Then
             Try
 
                 Using objFileStream As New FileStream(strFilepath, FileMode.Open)
                     Dim objBinaryReader As New BinaryReader(objFileStream)
-                    objBinaryReader.BaseStream.Seek(objOffset, SeekOrigin.Begin)
-                    Dim sngValue As Int16 = objBinaryReader.ReadInt16()
+                    objBinaryReader.BaseStream.Seek(lngOffset, SeekOrigin.Begin)
+                    Dim intValue As Int16 = objBinaryReader.ReadInt16()
                     objBinaryReader.Close()
                     objFileStream.Close()
 
-                    Return sngValue
+                    Return intValue
                 End Using
 
             Catch ex As Exception
