@@ -48,7 +48,7 @@ Partial Class frmMain
         Me.lblCustomFovAr_Title_SelectFile = New System.Windows.Forms.Label()
         Me.lblCustomFovAr_Title_CurrentFov = New System.Windows.Forms.Label()
         Me.btnCustomFovAr_ChooseExeFile = New System.Windows.Forms.Button()
-        Me.lblCustomFovAr_Title_Step2 = New System.Windows.Forms.Label()
+        Me.lblCustomFovAr_Title_PatchFov = New System.Windows.Forms.Label()
         Me.txtCustomFovAr_ExeFile = New System.Windows.Forms.TextBox()
         Me.txtCustomFovAr_WantedFov = New System.Windows.Forms.TextBox()
         Me.btnCustomFovAr_Apply_Fov = New System.Windows.Forms.Button()
@@ -215,7 +215,7 @@ Partial Class frmMain
         Me.gbCustomFovAr.Controls.Add(Me.lblCustomFovAr_Title_SelectFile)
         Me.gbCustomFovAr.Controls.Add(Me.lblCustomFovAr_Title_CurrentFov)
         Me.gbCustomFovAr.Controls.Add(Me.btnCustomFovAr_ChooseExeFile)
-        Me.gbCustomFovAr.Controls.Add(Me.lblCustomFovAr_Title_Step2)
+        Me.gbCustomFovAr.Controls.Add(Me.lblCustomFovAr_Title_PatchFov)
         Me.gbCustomFovAr.Controls.Add(Me.txtCustomFovAr_ExeFile)
         Me.gbCustomFovAr.Controls.Add(Me.txtCustomFovAr_WantedFov)
         Me.gbCustomFovAr.Controls.Add(Me.btnCustomFovAr_Apply_Fov)
@@ -327,15 +327,15 @@ Partial Class frmMain
         Me.btnCustomFovAr_ChooseExeFile.Text = "..."
         Me.btnCustomFovAr_ChooseExeFile.UseVisualStyleBackColor = True
         '
-        'lblCustomFovAr_Title_Step2
+        'lblCustomFovAr_Title_PatchFov
         '
-        Me.lblCustomFovAr_Title_Step2.AutoSize = True
-        Me.lblCustomFovAr_Title_Step2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblCustomFovAr_Title_Step2.Location = New System.Drawing.Point(16, 83)
-        Me.lblCustomFovAr_Title_Step2.Name = "lblCustomFovAr_Title_Step2"
-        Me.lblCustomFovAr_Title_Step2.Size = New System.Drawing.Size(83, 13)
-        Me.lblCustomFovAr_Title_Step2.TabIndex = 4
-        Me.lblCustomFovAr_Title_Step2.Text = "1. Patch FOV"
+        Me.lblCustomFovAr_Title_PatchFov.AutoSize = True
+        Me.lblCustomFovAr_Title_PatchFov.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblCustomFovAr_Title_PatchFov.Location = New System.Drawing.Point(16, 83)
+        Me.lblCustomFovAr_Title_PatchFov.Name = "lblCustomFovAr_Title_PatchFov"
+        Me.lblCustomFovAr_Title_PatchFov.Size = New System.Drawing.Size(83, 13)
+        Me.lblCustomFovAr_Title_PatchFov.TabIndex = 4
+        Me.lblCustomFovAr_Title_PatchFov.Text = "1. Patch FOV"
         '
         'txtCustomFovAr_ExeFile
         '
@@ -421,7 +421,7 @@ Partial Class frmMain
     Friend WithEvents btnCustomFovAr_Apply_Fov As System.Windows.Forms.Button
     Friend WithEvents txtCustomFovAr_WantedFov As System.Windows.Forms.TextBox
     Friend txtCustomFovAr_ExeFile As System.Windows.Forms.TextBox
-    Friend lblCustomFovAr_Title_Step2 As System.Windows.Forms.Label
+    Friend lblCustomFovAr_Title_PatchFov As System.Windows.Forms.Label
     Friend WithEvents btnCustomFovAr_ChooseExeFile As System.Windows.Forms.Button
     Friend lblCustomFovAr_Title_CurrentFov As System.Windows.Forms.Label
     Friend lblCustomFovAr_Title_SelectFile As System.Windows.Forms.Label
