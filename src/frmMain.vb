@@ -146,7 +146,7 @@ Public Class frmMain
         End If
     End Sub
 
-    Public Sub BtnCustomFovAr_Apply_Fov_Click(sender As Object, e As EventArgs) Handles btnCustomFovAr_Apply_Fov.Click
+    Public Sub btnCustomFovAr_Apply_Fov_Click(sender As Object, e As EventArgs) Handles btnCustomFovAr_Apply_Fov.Click
         Dim strFile As String = txtCustomFovAr_ExeFile.Text 'location of the patch file
         Dim sngFov As Single = 0 'wanted FOV
 
@@ -190,7 +190,7 @@ Public Class frmMain
     ''' The aspect ratio comes from the resolution already stored in the settings file, not from the
     ''' wanted-resolution boxes. Apply the resolution first, then the aspect ratio.
     ''' </summary>
-    Public Sub BtnCustomFovAr_Apply_Ar_Click(sender As Object, e As EventArgs) Handles btnCustomFovAr_Apply_Ar.Click
+    Public Sub btnCustomFovAr_Apply_Ar_Click(sender As Object, e As EventArgs) Handles btnCustomFovAr_Apply_Ar.Click
         Dim strFile As String = txtCustomFovAr_ExeFile.Text 'location of the patch file
         Dim strSettingsFile As String = txtCustomRes_SettingsFile.Text 'location of the settings file
 
