@@ -86,8 +86,7 @@ Public Class frmMain
     Private Sub btnCustomRes_ChooseSettingsFile_Click(sender As Object, e As EventArgs) Handles btnCustomRes_ChooseSettingsFile.Click
 
         'try to show open file dialog):
-        Dim blnDialogResult As Boolean = (sfdChooseProfile.ShowDialog() = Windows.Forms.DialogResult.OK)
-        If (blnDialogResult) Then
+        If (sfdChooseProfile.ShowDialog() = Windows.Forms.DialogResult.OK) Then
             'filename selected:
             Dim strFilename As String = sfdChooseProfile.FileName
 
@@ -129,8 +128,7 @@ Public Class frmMain
     ''' </summary>
     Private Sub btnCustomFovAr_ChooseExeFile_Click(sender As Object, e As EventArgs) Handles btnCustomFovAr_ChooseExeFile.Click
         'try to show open file dialog):
-        Dim blnDialogResult As Boolean = (sfdChooseExe.ShowDialog() = Windows.Forms.DialogResult.OK)
-        If (blnDialogResult) Then
+        If (sfdChooseExe.ShowDialog() = Windows.Forms.DialogResult.OK) Then
             'filename selected:
             Dim strFilename As String = sfdChooseExe.FileName
 
